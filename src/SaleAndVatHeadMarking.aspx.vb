@@ -131,7 +131,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
         ' instead of acting as pattern syntax.
         For Each m As Match In Regex.Matches(text, Regex.Escape(filter), RegexOptions.IgnoreCase)
             sb.Append(HttpUtility.HtmlEncode(text.Substring(pos, m.Index - pos)))
-            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(filter)).Append("</span>")
+            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(m.Value)).Append("</span>")
             pos = m.Index + m.Length
         Next
         sb.Append(HttpUtility.HtmlEncode(text.Substring(pos)))

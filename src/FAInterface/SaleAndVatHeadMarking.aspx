@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="SaleAndVatHeadMarking.aspx.vb" Inherits="FAInterface_SaleAndVatHeadMarking" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="SaleAndVatHeadMarking.aspx.vb" Inherits="FAInterface_SaleAndVatHeadMarking" %>
 
 <!DOCTYPE html PUBLIC "-//W3C//DTD XHTML 1.0 Transitional//EN" "http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd">
 
@@ -15,7 +15,49 @@
 
 
     <style type="text/css">
+        #UpdatePanel1 { margin-left: 3px; }
     </style>
+    <script type="text/javascript">
+        // Every message the page's code-behind sends: kind is 'Warning', 'Info' or 'Error'.
+        function ShowError(kind, text) {
+            var div = document.getElementById('divErrorMessage');
+            div.style.color = kind == 'Info' ? 'green' : 'red';
+            div.textContent = kind + ': ' + text;
+        }
+
+        // Typing in an account box of either grid lists the matching accounts just under it. The
+        // handler sits on the document, so it still serves the grids that a partial postback renders.
+        document.addEventListener('input', function (e) {
+            var box = e.target, filter = box.value;
+            if (box.type != 'text' || !/^(GrdTaxSec|GrdCategory)_/.test(box.id)) return;
+            Sys.Net.WebServiceProxy.invoke(location.pathname, 'LoadAjax', false,
+                { paramData: { Type: 'Purchase', sFilter: filter, CtrlId: box.id} },
+                function (html) {
+                    if (box.value != filter) return;
+                    var list = document.getElementById('divAccountList') || document.createElement('div');
+                    list.id = 'divAccountList';
+                    list.innerHTML = html;
+                    box.parentNode.insertBefore(list, box.nextSibling);
+                });
+        });
+
+        // An entry of the account list: the description goes into the box, the code into the
+        // hidden field beside it, which Save reads.
+        function SelectPurchase(description, code, ctrlId) {
+            var box = document.getElementById(ctrlId);
+            var inputs = box.parentNode.getElementsByTagName('input');
+            box.value = description;
+            for (var i = 0; i < inputs.length; i++) {
+                if (inputs[i].type == 'hidden') inputs[i].value = code;
+            }
+            var list = document.getElementById('divAccountList');
+            if (list) list.parentNode.removeChild(list);
+        }
+
+        function cmbStore_onclick() {
+            return true;
+        }
+    </script>
 </head>
 <body>
 <div id="divErrorMessage" style="">
@@ -34,7 +76,7 @@
                  <div class="spacerdiv">
             </div>
             
-                 <asp:UpdatePanel ID="UpdatePanel1" runat="server" style="margin-left: 3px" >
+                 <asp:UpdatePanel ID="UpdatePanel1" runat="server">
         <ContentTemplate>
         <br />
                       <table style="width: 100%;margin: 0px auto 1px  auto">
