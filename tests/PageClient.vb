@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class PageClient
 
-    Public Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8086/")
+    Public Const Site As String = "http://127.0.0.1:8086/"
     Public Const PagePath As String = "FAInterface/SaleAndVatHeadMarking.aspx"
 
     Private ReadOnly _cookies As New CookieContainer
