@@ -195,7 +195,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
         dt_markingScreen = _FAInterfaceBLL.GetMarkingScreen(Session("HoCode"))
         ' When this flag is "Y", the per-category account inputs are hidden and only the tax-rate
         ' grid is used for mapping.
-        If dt_markingScreen.Rows(0).Item("pac_gst") = "Y" Then
+        If dt_markingScreen.Rows.Count > 0 AndAlso dt_markingScreen.Rows(0).Item("pac_gst") = "Y" Then
             lbl_purchasetaxbased.InnerText = "Tax Based Sales Posting"
 
             FillRepeater(False, cmbStore.Value, Nothing)

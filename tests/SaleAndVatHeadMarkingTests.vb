@@ -57,6 +57,13 @@ Public Class SaleAndVatHeadMarkingTests
     End Sub
 
     <Fact>
+    Public Sub OkForAHeadOfficeWithNoMarkingScreenRowShowsTheEmptyPage()
+        Dim page As String = Ok(New PageClient(), "HO9", "ST3")
+        Assert.Contains("Tax Based Sales Posting", page)
+        Assert.DoesNotContain("hdnTaxname", page)
+    End Sub
+
+    <Fact>
     Public Sub TheTaxGridPagesPastFifteenRows()
         Dim client As New PageClient
         Dim page As String = Ok(client, "HO1", "ST1")
