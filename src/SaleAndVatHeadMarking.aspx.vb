@@ -141,8 +141,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
     Public Sub FillRepeater(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
         Try
 
-            Dim dtttblCategory As New DataTable
-            dtttblCategory = _FAInterfaceBLL.GetIteamMarking(Session("HoCode"), cmbStore.Value)
+            Dim dtttblCategory As DataTable = _FAInterfaceBLL.GetIteamMarking(Session("HoCode"), cmbStore.Value)
 
             If dtttblCategory.Rows.Count > 0 And Not IsNothing(dtttblCategory) Then
                 GrdCategory.DataSource = dtttblCategory
@@ -167,9 +166,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
 
         Try
 
-            Dim dtCategoryGrid As New DataTable
-
-            dtCategoryGrid = _FAInterfaceBLL.GetSalesMarking(Session("HoCode"), cmbStore.Value)
+            Dim dtCategoryGrid As DataTable = _FAInterfaceBLL.GetSalesMarking(Session("HoCode"), cmbStore.Value)
 
             If dtCategoryGrid.Rows.Count > 0 And Not IsNothing(dtCategoryGrid) Then
                 GrdTaxSec.DataSource = dtCategoryGrid
@@ -191,8 +188,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
 
 
     Protected Sub counterok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles counterok.ServerClick
-        Dim dt_markingScreen As New DataTable
-        dt_markingScreen = _FAInterfaceBLL.GetMarkingScreen(Session("HoCode"))
+        Dim dt_markingScreen As DataTable = _FAInterfaceBLL.GetMarkingScreen(Session("HoCode"))
         ' When this flag is "Y", the per-category account inputs are hidden and only the tax-rate
         ' grid is used for mapping.
         If dt_markingScreen.Rows.Count > 0 AndAlso dt_markingScreen.Rows(0).Item("pac_gst") = "Y" Then
@@ -326,7 +322,6 @@ Partial Class FAInterface_SaleAndVatHeadMarking
                 Next
             End With
 
-            value = New Object()
             value = _FAInterfaceBLL.SaveTaxPharmacy(TXMarkPh)
 
 
@@ -358,11 +353,9 @@ Partial Class FAInterface_SaleAndVatHeadMarking
     ''' header here keeps it on every request, not only after DataBind.
     ''' </summary>
     Protected Sub GrdTaxSec_RowCreated(ByVal sender As Object, ByVal e As GridViewRowEventArgs) Handles GrdTaxSec.RowCreated
-        Dim gvr As New GridViewRow(0, 0, DataControlRowType.Header, DataControlRowState.Normal)
         Dim gv As GridView = Nothing
         Dim HCell As TableHeaderCell = Nothing
         Dim row As GridViewRow = Nothing
-        Dim cell As TableCell = Nothing
         Try
 
             gv = DirectCast(sender, GridView)
@@ -399,11 +392,9 @@ Partial Class FAInterface_SaleAndVatHeadMarking
     End Sub
 
     Protected Sub GrdCategory_RowCreated(ByVal sender As Object, ByVal e As GridViewRowEventArgs) Handles GrdCategory.RowCreated
-        Dim gvr As New GridViewRow(0, 0, DataControlRowType.Header, DataControlRowState.Normal)
         Dim gv As GridView = Nothing
         Dim HCell As TableHeaderCell = Nothing
         Dim row As GridViewRow = Nothing
-        Dim cell As TableCell = Nothing
         Try
 
             gv = DirectCast(sender, GridView)
