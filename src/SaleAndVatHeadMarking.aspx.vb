@@ -58,7 +58,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
     <System.Web.Services.WebMethod()> _
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
         Dim _FAInterfaceBLL As New FAInterfaceBLL
-        Dim dtaction As New DataTable
+        Dim dtAccount As New DataTable
         Dim strdata As New StringBuilder
         strdata.Append("")
 
@@ -76,16 +76,16 @@ Partial Class FAInterface_SaleAndVatHeadMarking
 
             ' Only the "Purchase" type is handled. Any other type returns an empty string.
             If strType = "Purchase" Then
-                dtaction = _FAInterfaceBLL.GetAccountMaster(paramData("sFilter"))
-                If dtaction.Rows.Count > 0 Then
+                dtAccount = _FAInterfaceBLL.GetAccountMaster(paramData("sFilter"))
+                If dtAccount.Rows.Count > 0 Then
                     strdata.AppendLine("<Ul>")
                 End If
-                For Each dr As DataRow In dtaction.Rows
+                For Each dr As DataRow In dtAccount.Rows
                     strdata.AppendLine("<li><a href=""javascript:SelectPurchase('" + JsArg(dr("CACC_DESC").ToString()) + "'," & JsArg(dr("NACC_CODE").ToString()) & ",'" & JsArg(paramData("CtrlId")) & "');"">" & HighlightMatch(dr("CACC_DESC").ToString, paramData("sFilter")) & "</a></li>")
                 Next
                 ' The list tag is opened only when rows exist, so an empty result gets the "No
                 ' Data Found" list instead of an empty one.
-                If dtaction.Rows.Count > 0 Then
+                If dtAccount.Rows.Count > 0 Then
                     strdata.AppendLine("</Ul>")
                 Else
 
@@ -138,13 +138,13 @@ Partial Class FAInterface_SaleAndVatHeadMarking
         Return sb.ToString
     End Function
 
-    Public Sub FillRepeater(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
+    Public Sub FillGrdCategory(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
         Try
 
-            Dim dtttblCategory As DataTable = _FAInterfaceBLL.GetIteamMarking(Session("HoCode"), cmbStore.Value)
+            Dim dtCategory As DataTable = _FAInterfaceBLL.GetIteamMarking(Session("HoCode"), cmbStore.Value)
 
-            If dtttblCategory.Rows.Count > 0 And Not IsNothing(dtttblCategory) Then
-                GrdCategory.DataSource = dtttblCategory
+            If dtCategory.Rows.Count > 0 And Not IsNothing(dtCategory) Then
+                GrdCategory.DataSource = dtCategory
                 GrdCategory.DataBind()
             Else
                 ' Binding Nothing clears the grid, so rows left from a previously selected store
@@ -166,10 +166,10 @@ Partial Class FAInterface_SaleAndVatHeadMarking
 
         Try
 
-            Dim dtCategoryGrid As DataTable = _FAInterfaceBLL.GetSalesMarking(Session("HoCode"), cmbStore.Value)
+            Dim dtTaxGrid As DataTable = _FAInterfaceBLL.GetSalesMarking(Session("HoCode"), cmbStore.Value)
 
-            If dtCategoryGrid.Rows.Count > 0 And Not IsNothing(dtCategoryGrid) Then
-                GrdTaxSec.DataSource = dtCategoryGrid
+            If dtTaxGrid.Rows.Count > 0 And Not IsNothing(dtTaxGrid) Then
+                GrdTaxSec.DataSource = dtTaxGrid
                 GrdTaxSec.DataBind()
             Else
 
@@ -194,11 +194,11 @@ Partial Class FAInterface_SaleAndVatHeadMarking
         If dt_markingScreen.Rows.Count > 0 AndAlso dt_markingScreen.Rows(0).Item("pac_gst") = "Y" Then
             lbl_purchasetaxbased.InnerText = "Tax Based Sales Posting"
 
-            FillRepeater(False, cmbStore.Value, Nothing)
+            FillGrdCategory(False, cmbStore.Value, Nothing)
             FillGrdTaxSec(False, cmbStore.Value, Nothing)
             Dim i As Integer
             With GrdCategory
-                ' This must run after FillRepeater, because the rows and their controls exist only
+                ' This must run after FillGrdCategory, because the rows and their controls exist only
                 ' once the grid is bound.
                 For i = 0 To GrdCategory.Rows.Count - 1
                     CType(.Rows(i).FindControl("lblItemCatName"), Label).Visible = False
@@ -215,7 +215,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
             End If
         Else
             lbl_purchasetaxbased.InnerText = "Tax Based Sales Posting"
-            FillRepeater(False, cmbStore.Value, Nothing)
+            FillGrdCategory(False, cmbStore.Value, Nothing)
             FillGrdTaxSec(False, cmbStore.Value, Nothing)
         End If
 
@@ -226,7 +226,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
             ' GridView does not rebind itself on paging. The new index must be set before
             ' rebinding, or the old page is shown again.
             GrdCategory.PageIndex = e.NewPageIndex
-            FillRepeater(False, cmbStore.Value, Nothing)
+            FillGrdCategory(False, cmbStore.Value, Nothing)
 
         Catch ex As Exception
             Dim genFun As New GenFunction
@@ -332,7 +332,7 @@ Partial Class FAInterface_SaleAndVatHeadMarking
 
                     _genFun.RunScript(Me, "ShowError('Info','Data Saved Successfully')", True)
                     ' After a successful save only the category grid is rebound.
-                    FillRepeater(False)
+                    FillGrdCategory(False)
                 Else
 
                     _genFun.RunScript(Me, "ShowError('Error','There is an Error')", True)
